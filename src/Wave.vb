@@ -24,7 +24,7 @@ Public Class Wave
         Dim kr As Double = k * dia / 2
         Dim sa As Double = Sinh(kd)
         Dim ca As Double = Cosh(kd)
-        Dim cb As Double = sa / ca
+        Dim cb As Double = Tanh(kd)
 
         ' Every Get_BJN or Get_BYN call overwrites bjn or byn, so each result is copied before the
         ' next call.
@@ -146,7 +146,7 @@ Public Class Wave
                     'if x>4
                     b = 4 / x
                     b *= b
-                    e = ((((-3.7043E-06 * b + 1.73565E-05) * b - 4.87613E-05) * b - 0.00017343) * b - 0.001753062) * b + 0.3989422793
+                    e = ((((-3.7043E-06 * b + 1.73565E-05) * b - 4.87613E-05) * b + 0.00017343) * b - 0.001753062) * b + 0.3989422793
                     f = ((((0.0000032312 * b - 1.42078E-05) * b + 3.42468E-05) * b - 8.69791E-05) * b + 0.0004564324) * b - 0.0124669441
                     g = ((((0.0000042414 * b - 2.0092E-05) * b + 5.80759E-05) * b - 0.000223203) * b + 0.0029218256) * b + 0.3989422819
                     h = ((((-3.6594E-06 * b + 1.622E-05) * b - 3.98708E-05) * b + 0.0001064741) * b - 0.00063904) * b + 0.0374008364
@@ -171,14 +171,14 @@ Public Class Wave
                     i = b
                     For k = 1 To 15
                         If k - 1 <> 0 Then o += 1 / (k - 1)
-                        If k - 1 = 0 Then q = k : p = b - o : a = a * (-m) / (q * q) * (1 - 1 / (q * p)) : i += a
+                        q = k : p = b - o : a = a * (-m) / (q * q) * (1 - 1 / (q * p)) : i += a
                     Next k
                     a = l * (b - 0.5)
                     o = 0
                     j = a
                     For k = 2 To 16
                         o += 1 / (k - 1)
-                        q = k : q -= 1 : p = b - o : a = a * (-m) / (q * q) * ((p - 0.5 / q) / (p + 0.5 / q)) : j += a
+                        q = k : q -= 1 : p = b - o : a = a * (-m) / (q * (q + 1)) * ((p - 0.5 / (q + 1)) / (p + 0.5 / q)) : j += a
                     Next k
                     r = 2 / Pi : i = r * i : j = -r / x + r * j
                 End If
