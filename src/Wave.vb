@@ -87,9 +87,9 @@ Public Class Wave
                 If n - ntest < 0 Then
                     J = 0
                     If x < 1 Then m = 4 * x + 6
-                    If x >= 1.0 & x < 10.0 Then m = 2 * x + 8 : J = n + 7
-                    If x >= 10.0 & x < 50.0 Then m = 1.3 * x + 15 : J = n + 10
-                    If x >= 50.0 & x < 100.0 Then m = 1.1 * x + 25
+                    If x >= 1.0 AndAlso x < 10.0 Then m = 2 * x + 8 : J = n + 7
+                    If x >= 10.0 AndAlso x < 50.0 Then m = 1.3 * x + 15 : J = n + 10
+                    If x >= 50.0 AndAlso x < 100.0 Then m = 1.1 * x + 25
                     If x >= 100 Then m = x + 35
                     If J > m Then m = J
                     ' Backward recurrence J(k-1) = 2k/x J(k) - J(k+1), starting from a tiny seed
@@ -136,7 +136,7 @@ Public Class Wave
             If x < 0 Then
                 mess = "byn error n>=0,x<0"
             End If
-            If x = 0 & n > 1 Then
+            If x = 0 AndAlso n > 1 Then
                 mess = "byn error n>1,x=0"
             End If
             If x > 0 Then

@@ -52,6 +52,19 @@ Public Class JobTests
             Assert.Equal("2.0", Box(f, "Mass"))
             Assert.Equal("50", Box(f, "NumH"))
             Assert.Equal("50", Box(f, "NumT"))
+            ' Computing with the boxes blank shows a message, which the timer closes, and no result.
+            Dim shown As Boolean = False
+            Using t As New Timer With {.Interval = 500}
+                AddHandler t.Tick, Sub()
+                                       For Each o As Form In Application.OpenForms
+                                           If o IsNot f Then shown = True : o.Close() : Exit For
+                                       Next
+                                   End Sub
+                t.Start()
+                CType(f.Controls("Button1"), Button).PerformClick()
+            End Using
+            Assert.True(shown)
+            Assert.Equal("", Box(f, "MaxF"))
         End Using
     End Sub
 End Class

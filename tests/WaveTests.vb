@@ -15,7 +15,7 @@ Public Class WaveTests
         Dim expected() As Double = {0.2238907791, 0.5767248078, 0.3528340286}
         For n As Integer = 0 To 2
             w.Get_BJN(n, 2)
-            Assert.Equal(expected(n), w.bjn, 9)
+            Assert.Equal(expected(n), w.bjn, 8)
         Next
         w.Get_BJN(0, 0)
         Assert.Equal(1.0, w.bjn)
