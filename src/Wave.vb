@@ -22,8 +22,6 @@ Public Class Wave
         Dim Pi As Double = 3.1415926535897931
         Dim w As Double = 2 * Math.PI / T
         Dim kr As Double = k * dia / 2
-        Dim sa As Double = Sinh(kd)
-        Dim ca As Double = Cosh(kd)
         Dim cb As Double = Tanh(kd)
 
         ' Every Get_BJN or Get_BYN call overwrites bjn or byn, so each result is copied before the
