@@ -17,9 +17,8 @@ Public Class Wave
         Dim FDrag As Complex
         Dim FInert As Double
         Dim Fr, FDr, tt As Double
-        Dim i As Complex = New Complex(0, 1)
-        Dim rho As Double = 1.0295616717635065
-        Dim Pi As Double = 3.1415926535897931
+        Dim i As Complex = Complex.ImaginaryOne
+        Dim rho As Double = 10.1 / 9.81
         Dim w As Double = 2 * Math.PI / T
         Dim kr As Double = k * dia / 2
         Dim cb As Double = Tanh(kd)
@@ -122,7 +121,6 @@ Public Class Wave
     Public Sub Get_BYN(n As Integer, x As Double)
         Dim a, b, c, e, f, g, h, i, j, l, m, o, p, q, r, s, t, u As Double
         Dim k, w As Integer
-        Dim Pi As Double = 3.1415926535897931
         i = 0
         j = 0
         ' Any input that is not computed returns this large negative value, including x = 0.
