@@ -201,24 +201,23 @@ Public Class Wave
 
     Public Sub Newton(d As Double, T As Double)
         Dim Prev_kd, cf, fp As Double
-        ' Pi holds 2*pi here.
-        Dim Pi As Double = 2 * Math.PI
-        Dim Ld, sf, ground As Double
+        Dim TwoPi As Double = 2 * Math.PI
+        Dim Ld, sf, sinh2kd As Double
 
-        Dim nmax = 100
+        Dim cfmax = 100
         ' cf = 2*pi*d / L0, with deep-water length L0 = gT^2/(2*pi). For d = 10 and T = 8, cf is
         ' about 0.63.
-        cf = Pi * d / (9.8 * T * T / Pi)
+        cf = TwoPi * d / (9.8 * T * T / TwoPi)
         Dim error1 As Double = 10
-        Dim tonerror As Double = 0.00001
+        Dim tolerance As Double = 0.00001
 
         Ld = 0.0
         ' Above 100, tanh(kd) is 1 to double precision, so kd equals cf.
-        If cf > nmax Then
+        If cf > cfmax Then
             Ld = cf
         ElseIf cf < 1 Then
             Prev_kd = Sqrt(d)
-            Do While Abs(error1) > tonerror
+            Do While Abs(error1) > tolerance
                 fp = Sinh(Prev_kd)
                 sf = Cosh(Prev_kd) / fp
                 ' Newton step on kd - cf*coth(kd) = 0, the dispersion relation kd*tanh(kd) = cf.
@@ -228,7 +227,7 @@ Public Class Wave
             Loop
         Else
             Prev_kd = cf
-            Do While Abs(error1) > tonerror
+            Do While Abs(error1) > tolerance
                 fp = Sinh(Prev_kd)
                 sf = Cosh(Prev_kd) / fp
                 Ld = Prev_kd - (Prev_kd - cf * sf) / (1 + cf * (sf * sf - 1))
@@ -238,11 +237,11 @@ Public Class Wave
         End If
 
         kd = Ld
-        L = Pi * d / kd
-        C = Pi * d / T / kd
-        ground = Sinh(2 * kd)
+        L = TwoPi * d / kd
+        C = TwoPi * d / T / kd
+        sinh2kd = Sinh(2 * kd)
         ' Cg goes from C/2 in deep water to C in shallow water.
-        Cg = C / 2 * (1 + 2 * kd / ground)
+        Cg = C / 2 * (1 + 2 * kd / sinh2kd)
         k = kd / d
     End Sub
 End Class
