@@ -99,12 +99,11 @@ Public Class Wave
                     If m - (m \ 2) * 2 <> 0 Then ip = 1
                     If m - (m \ 2) * 2 = 0 Then ip = -1
                     For k = 1 To m - 2
-                        Dim mk As Integer = m - k
-                        h = mk
+                        h = m - k
                         g = 2 * h * a / x - b
                         b = a
                         a = g
-                        If mk - n - 1 = 0 Then bjn = g
+                        If m - k - n - 1 = 0 Then bjn = g
                         ip = -ip
                         f = 1 + ip
                         c += g * f
@@ -174,7 +173,7 @@ Public Class Wave
                     j = a
                     For k = 2 To 16
                         o += 1 / (k - 1)
-                        q = k : q -= 1 : p = b - o : a = a * (-m) / (q * (q + 1)) * ((p - 0.5 / (q + 1)) / (p + 0.5 / q)) : j += a
+                        q = k - 1 : p = b - o : a = a * (-m) / (q * (q + 1)) * ((p - 0.5 / (q + 1)) / (p + 0.5 / q)) : j += a
                     Next k
                     r = 2 / Pi : i = r * i : j = -r / x + r * j
                 End If
